@@ -22,7 +22,7 @@ Public Class AdminTurnos
                 RefrescarPantalla()
             Else
                 Me.Text = String.Format("LICENCIA INVÁLIDA O VENCIDA ---- {0}", Me.Text)
-                ShowError(Me, "Su licencia es inválida o ha vencido")
+                Me.ShowError("Su licencia es inválida o ha vencido")
                 Me.btnAgregaEspera.Enabled = False
                 Me.btnEntregadoListo.Enabled = False
                 Me.btnEsperaListo.Enabled = False
@@ -39,7 +39,7 @@ Public Class AdminTurnos
             Me.Text = String.Format("{0} ({1})", Me.Text, Application.ProductVersion)
 
         Catch ex As Exception
-            ShowError(Me, ex)
+            Me.ShowError(ex)
         End Try
     End Sub
 
@@ -52,34 +52,34 @@ Public Class AdminTurnos
         Try
             RefrescarPantalla()
         Catch ex As Exception
-            ShowError(Me, ex)
+            Me.ShowError(ex)
         End Try
     End Sub
 
     Private Sub btnReiniciarTurnero_Click(sender As Object, e As EventArgs) Handles btnReiniciarTurnero.Click
 
-        If ShowPregunta(Me, String.Format("¿Desea reiniciar el turnero?{0}{0}Se eliminaran todos los turnos cargados{0}Se llevará a 1 el siguiente número", Environment.NewLine)) = Windows.Forms.DialogResult.Yes Then
+        If Me.ShowPregunta(String.Format("¿Desea reiniciar el turnero?{0}{0}Se eliminaran todos los turnos cargados{0}Se llevará a 1 el siguiente número", Environment.NewLine)) = Windows.Forms.DialogResult.Yes Then
             _turnos.ReiniciarTurnero()
         End If
     End Sub
 
     Private Sub btnReiniciaEnEspera_Click(sender As Object, e As EventArgs) Handles btnReiniciaEnEspera.Click
 
-        If ShowPregunta(Me, "¿Desea quitar todos los turnos de la lista En Espera?") = Windows.Forms.DialogResult.Yes Then
+        If Me.ShowPregunta("¿Desea quitar todos los turnos de la lista En Espera?") = Windows.Forms.DialogResult.Yes Then
             _turnos.ReiniciarEnEspera()
         End If
     End Sub
 
     Private Sub btnReiniciaListo_Click(sender As Object, e As EventArgs) Handles btnReiniciaListo.Click
 
-        If ShowPregunta(Me, "¿Desea quitar todos los turnos de la lista Listo?") = Windows.Forms.DialogResult.Yes Then
+        If Me.ShowPregunta("¿Desea quitar todos los turnos de la lista Listo?") = Windows.Forms.DialogResult.Yes Then
             _turnos.ReiniciarListo()
         End If
     End Sub
 
     Private Sub btnReiniciaEntregado_Click(sender As Object, e As EventArgs) Handles btnReiniciaEntregado.Click
 
-        If ShowPregunta(Me, "¿Desea quitar todos los turnos de la lista Entregado?") = Windows.Forms.DialogResult.Yes Then
+        If Me.ShowPregunta("¿Desea quitar todos los turnos de la lista Entregado?") = Windows.Forms.DialogResult.Yes Then
             _turnos.ReiniciarEntregado()
         End If
     End Sub
@@ -96,7 +96,7 @@ Public Class AdminTurnos
             ' any error it raises is shown, not rethrown.
             _turnos.AgregarProximoTurnoEspera(Me.txtProximoNumero.Text)
         Catch ex As Exception
-            ShowError(Me, ex)
+            Me.ShowError(ex)
         End Try
     End Sub
 
@@ -115,7 +115,7 @@ Public Class AdminTurnos
         Try
             _turnos.PasarEsperaListo(SelectedItemsToArray(Me.LvEspera))
         Catch ex As Exception
-            ShowError(Me, ex)
+            Me.ShowError(ex)
         End Try
     End Sub
 
@@ -138,7 +138,7 @@ Public Class AdminTurnos
         Try
             _turnos.PasarListoEntregado(SelectedItemsToArray(Me.LvListo))
         Catch ex As Exception
-            ShowError(Me, ex)
+            Me.ShowError(ex)
         End Try
     End Sub
 
@@ -157,7 +157,7 @@ Public Class AdminTurnos
         Try
             _turnos.PasarEntregadoListo(SelectedItemsToArray(Me.LvEntregado))
         Catch ex As Exception
-            ShowError(Me, ex)
+            Me.ShowError(ex)
         End Try
     End Sub
 
@@ -171,7 +171,7 @@ Public Class AdminTurnos
         Try
             _turnos.PasarListoEspera(SelectedItemsToArray(Me.LvListo))
         Catch ex As Exception
-            ShowError(Me, ex)
+            Me.ShowError(ex)
         End Try
     End Sub
 

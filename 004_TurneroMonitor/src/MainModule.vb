@@ -14,9 +14,9 @@ Module MainModule
         Windows.Forms.Application.SetCompatibleTextRenderingDefault(False)
         Dim configuraciones As Configuraciones = (New ConfiguracionesXml).Leer
         Dim frmMonitor As Form = Nothing
-        If configuraciones.PantallaMonitor = PantallasMonitor.Monitor Then
+        If configuraciones.PantallaMonitor = PantallasMonitor.PantallaCompleta Then
             frmMonitor = New MonitorTurno
-        ElseIf configuraciones.PantallaMonitor = PantallasMonitor.MonitorSimple Then
+        ElseIf configuraciones.PantallaMonitor = PantallasMonitor.PantallaNumerosLogo Then
             frmMonitor = New MonitorTurnoSimple
         Else
             FormExtensions.ShowError(Nothing, String.Format("La pantalla {0} no es válida.", configuraciones.PantallaMonitor))

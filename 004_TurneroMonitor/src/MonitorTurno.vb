@@ -51,7 +51,7 @@ Public Class MonitorTurno
             End Try
         Else
             Me.Text = String.Format("LICENCIA INVÁLIDA O VENCIDA ---- {0}", Me.Text)
-            ShowError(Me, "Su licencia es inválida o ha vencido")
+            Me.ShowError("Su licencia es inválida o ha vencido")
         End If
 
         Me.Text = $"{Me.Text} ({Application.ProductVersion})"

@@ -16,6 +16,7 @@ Namespace Extensiones
             Return pantalla = PantallasMonitor.PantallaCompleta
         End Function
 
+        <System.Runtime.CompilerServices.Extension>
         Public Function ValidaCarpetaImagenes(pantalla As PantallasMonitor) As Boolean
             ' The images folder follows the same rule as videos and is required only in
             ' full-screen mode.
