@@ -5,13 +5,15 @@ Public Class ManejadorDeTurnosTests
     Private ReadOnly _archivo As String = Path.Combine(CarpetaTemporal(), "Turnero.xml")
 
     <Fact>
-    Public Sub UnaSugerenciaNoNumericaTomaElContador()
+    Public Sub UnaSugerenciaQueNoEsEnteraTomaElContador()
         Dim turnos As New ManejadorDeTurnos(_archivo)
 
-        turnos.AgregarProximoTurnoEspera("abc")
+        For Each sugerencia As String In {"abc", "1.5", "99999999999"}
+            turnos.AgregarProximoTurnoEspera(sugerencia)
+        Next
 
-        Assert.Equal({"1"}, turnos.EnEspera())
-        Assert.Equal(2, turnos.ProximoTurno())
+        Assert.Equal({"1", "2", "3"}, turnos.EnEspera())
+        Assert.Equal(4, turnos.ProximoTurno())
     End Sub
 
     <Fact>
@@ -64,14 +66,13 @@ Public Class ManejadorDeTurnosTests
     End Sub
 
     <Fact>
-    Public Sub UnArchivoFaltanteOIlegibleDaUnaColaVacia()
-        For Each contenido As String In {Nothing, "no es xml"}
-            If contenido IsNot Nothing Then File.WriteAllText(_archivo, contenido)
+    Public Sub UnArchivoFaltanteDaUnaColaVaciaYUnoIlegibleNoSePisa()
+        Dim turnos As Entidades.Turnos = New TurnosXml(_archivo).Leer()
+        Assert.Empty(turnos.Espera)
+        Assert.Equal(1, turnos.ProximoTurno)
 
-            Dim turnos As Entidades.Turnos = New TurnosXml(_archivo).Leer()
-
-            Assert.Empty(turnos.Espera)
-            Assert.Equal(1, turnos.ProximoTurno)
-        Next
+        File.WriteAllText(_archivo, "no es xml")
+        Assert.ThrowsAny(Of Exception)(Function() New ManejadorDeTurnos(_archivo))
+        Assert.Equal("no es xml", File.ReadAllText(_archivo))
     End Sub
 End Class

@@ -10,6 +10,8 @@ Public Class MonitorTests
     Public Sub MostrarNumeroMuestraLosCuatroListosMasNuevosDelArchivo(pantalla As Type)
         Dim archivo As String = Path.Combine(CarpetaTemporal(), "Turnero.xml")
         Using monitor As Form = DirectCast(Activator.CreateInstance(pantalla), Form)
+            ' A tick before a turn file could be opened does not fail.
+            Invocar(monitor, "MostrarNumero")
             Asignar(monitor, "_turnos", New ManejadorDeTurnos(archivo))
             Dim admin As New ManejadorDeTurnos(archivo)
             For i As Integer = 1 To 5

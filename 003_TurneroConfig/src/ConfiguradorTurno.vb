@@ -155,7 +155,10 @@ Public Class ConfiguradorTurno
             _config.DirectorioVideos = txtCarpetaVideo.Text
             _config.DirectorioImagenes = txtCarpetaImagenes.Text
             _config.ArchivoTurnero = txtArchivoTurnero.Text
-            _config.IntervaloEntreImagenes = Integer.Parse(txtSegundosImagen.Text)
+            ' Checked above only for a screen with images; otherwise a box with no whole number
+            ' keeps the loaded value.
+            Dim segundosImagen As Integer
+            If Integer.TryParse(txtSegundosImagen.Text, segundosImagen) Then _config.IntervaloEntreImagenes = segundosImagen
             _config.IntervaloRelecturaTurnero = Integer.Parse(txtSegundosTurnero.Text)
             _config.IntervaloTiempoFlash = Integer.Parse(txtTiempoFlash.Text)
             ' This interval is the only Decimal one; the others are whole seconds. For example,

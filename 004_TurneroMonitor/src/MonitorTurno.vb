@@ -72,6 +72,8 @@ Public Class MonitorTurno
 
 
     Private Sub MostrarNumero()
+        ' Stays Nothing when the turn file could not be opened at load, so nothing is refreshed.
+        If _turnos Is Nothing Then Return
         ' Snapshot taken before refreshing, so a number that has just become ready can be told
         ' apart from those already shown.
         Dim lista1 = _turnos.EnListo.ToList()
@@ -139,7 +141,10 @@ Public Class MonitorTurno
         Try
             _ultimaMostrada += 1
             If _ultimaMostrada > _listaPicture.Count - 1 Then _ultimaMostrada = 0
+            ' The image shown before is released, with its file.
+            Dim anterior As Image = PictPublicidad.Image
             PictPublicidad.Image = Image.FromFile(_listaPicture(_ultimaMostrada))
+            anterior?.Dispose()
         Catch ex As Exception
         End Try
     End Sub

@@ -120,9 +120,11 @@ Namespace Reglas
             Dim actual As Boolean = _suspendOnTurnosChanged
             _suspendOnTurnosChanged = True
 
-            ' A non-numeric suggestion is ignored, and the stored counter is used instead.
-            If IsNumeric(proximoSugerido) Then
-                SetProximoNumero(Integer.Parse(proximoSugerido))
+            ' A suggestion that is not a whole number is ignored, and the stored counter is used
+            ' instead.
+            Dim proximo As Integer
+            If Integer.TryParse(proximoSugerido, proximo) Then
+                SetProximoNumero(proximo)
             End If
 
             AgregarProximoTurnoEspera()

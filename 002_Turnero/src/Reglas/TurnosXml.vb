@@ -43,9 +43,9 @@ Namespace Reglas
                         Return CType(serializador.Deserialize(sr), Turnos)
                     End Using
                 Catch ex As Exception
-                    ' Any read or parse failure also yields an empty Turnos, so callers cannot
-                    ' tell a corrupt file from an absent one.
-                    Return New Turnos
+                    ' A read or parse failure is passed on, so a corrupt file is not taken for an
+                    ' absent one and overwritten with an empty queue.
+                    Throw
                 End Try
             Else
                 Return New Turnos
