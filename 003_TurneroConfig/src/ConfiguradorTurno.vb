@@ -158,7 +158,9 @@ Public Class ConfiguradorTurno
             ' Checked above only for a screen with images; otherwise a box with no whole number
             ' keeps the loaded value.
             Dim segundosImagen As Integer
-            If Integer.TryParse(txtSegundosImagen.Text, segundosImagen) Then _config.IntervaloEntreImagenes = segundosImagen
+            If Integer.TryParse(txtSegundosImagen.Text, segundosImagen) Then
+                _config.IntervaloEntreImagenes = segundosImagen
+            End If
             _config.IntervaloRelecturaTurnero = Integer.Parse(txtSegundosTurnero.Text)
             _config.IntervaloTiempoFlash = Integer.Parse(txtTiempoFlash.Text)
             ' This interval is the only Decimal one; the others are whole seconds. For example,
