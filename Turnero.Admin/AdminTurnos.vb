@@ -105,7 +105,7 @@ Public Class AdminTurnos
         PasarEsperaListo()
     End Sub
 
-    Private Sub LvEspera_Click(sender As Object, e As EventArgs) Handles LvEspera.DoubleClick
+    Private Sub LvEspera_DoubleClick(sender As Object, e As EventArgs) Handles LvEspera.DoubleClick
 
         PasarEsperaListo()
     End Sub
@@ -147,7 +147,7 @@ Public Class AdminTurnos
         PasarEntregadoListo()
     End Sub
 
-    Private Sub ListEntregado_DoubleClick(sender As Object, e As EventArgs) Handles LvEntregado.DoubleClick
+    Private Sub LvEntregado_DoubleClick(sender As Object, e As EventArgs) Handles LvEntregado.DoubleClick
 
         PasarEntregadoListo()
     End Sub

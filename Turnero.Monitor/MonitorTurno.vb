@@ -76,7 +76,7 @@ Public Class MonitorTurno
         If _turnos Is Nothing Then Return
         ' Snapshot taken before refreshing, so a number that has just become ready can be told
         ' apart from those already shown.
-        Dim lista1 = _turnos.EnListo.ToList()
+        Dim listaAntigua = _turnos.EnListo.ToList()
         Try
             _turnos.RefrescarTurnero()
         Catch ex As Exception
@@ -85,18 +85,18 @@ Public Class MonitorTurno
 
         Try
             ' Reversed so the last entry of EnListo fills position 1.
-            Dim lista = _turnos.EnListo.Reverse.ToList
+            Dim listaTurnos = _turnos.EnListo.Reverse.ToList
             ' Flash only when the newest number was absent from the previous snapshot. A refresh
             ' with no new head leaves any current flash alone.
-            If lista.Count > 0 AndAlso Not lista1.Contains(lista(0)) Then
+            If listaTurnos.Count > 0 AndAlso Not listaAntigua.Contains(listaTurnos(0)) Then
                 debeTitilar = True
                 TimerTiempoFlash.Start()
             End If
 
-            lblPosicion1.Text = If(lista.Count > 0, lista(0), "")
-            lblPosicion2.Text = If(lista.Count > 1, lista(1), "")
-            lblPosicion3.Text = If(lista.Count > 2, lista(2), "")
-            lblPosicion4.Text = If(lista.Count > 3, lista(3), "")
+            lblPosicion1.Text = If(listaTurnos.Count > 0, listaTurnos(0), "")
+            lblPosicion2.Text = If(listaTurnos.Count > 1, listaTurnos(1), "")
+            lblPosicion3.Text = If(listaTurnos.Count > 2, listaTurnos(2), "")
+            lblPosicion4.Text = If(listaTurnos.Count > 3, listaTurnos(3), "")
 
         Catch ex As Exception
 
@@ -112,8 +112,8 @@ Public Class MonitorTurno
     Private Sub ReproducirListVideo()
         Try
             For Each video In Reglas.CargarArchivos.Videos(_config)
-                Dim media2 As WMPLib.IWMPMedia = AxWindowsMediaPlayer1.newMedia(video)
-                AxWindowsMediaPlayer1.currentPlaylist.appendItem(media2)
+                Dim media As WMPLib.IWMPMedia = AxWindowsMediaPlayer1.newMedia(video)
+                AxWindowsMediaPlayer1.currentPlaylist.appendItem(media)
             Next
             AxWindowsMediaPlayer1.Ctlcontrols.play()
         Catch ex As Exception

@@ -6,12 +6,12 @@ Namespace Reglas
     ''' All members are shared, so the class is used without an instance.
     ''' </summary>
     Public MustInherit Class CargarArchivos
-        Public Shared Function Videos(RutaPath As Configuraciones) As List(Of String)
-            Return CargaListaArchivos(RutaPath.DirectorioVideos, "*.mp4", "*.avi", "*.wmv")
+        Public Shared Function Videos(configuraciones As Configuraciones) As List(Of String)
+            Return CargaListaArchivos(configuraciones.DirectorioVideos, "*.mp4", "*.avi", "*.wmv")
         End Function
 
-        Public Shared Function Imagenes(RutaPath As Configuraciones) As List(Of String)
-            Return CargaListaArchivos(RutaPath.DirectorioImagenes, "*.jpeg", "*.jpg", "*.png")
+        Public Shared Function Imagenes(configuraciones As Configuraciones) As List(Of String)
+            Return CargaListaArchivos(configuraciones.DirectorioImagenes, "*.jpeg", "*.jpg", "*.png")
         End Function
 
         Private Shared Function CargaListaArchivos(path As String, ParamArray filtro As String()) As List(Of String)
