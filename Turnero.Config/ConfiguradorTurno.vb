@@ -104,7 +104,7 @@ Public Class ConfiguradorTurno
             End If
             ' DirectCast needs SelectedValue to be a boxed PantallasMonitor. Any other value type
             ' in the combo makes it throw, and the error is shown through the Catch below.
-            Dim pantalla As Turnero.Entidades.PantallasMonitor = DirectCast(cmbPantallaMonitor.SelectedValue, Turnero.Entidades.PantallasMonitor)
+            Dim pantalla As PantallasMonitor = DirectCast(cmbPantallaMonitor.SelectedValue, PantallasMonitor)
             ' ********** COMPRUEBO PANTALLA *************
             If pantalla.ValidaArchivoLogo AndAlso String.IsNullOrEmpty(txtImagenLogo.Text) Then
                 Call Me.ShowError("Debe seleccionar una imagen de logo.")
@@ -168,8 +168,7 @@ Public Class ConfiguradorTurno
             _config.IntervaloFlash = Decimal.Parse(txtFlash.Text)
             _config.Licencia = txtLicencia.Text
 
-            Dim r As New ConfiguracionesXml
-            r.Guardar(_config)
+            Call New ConfiguracionesXml().Guardar(_config)
             ' The form closes only if Guardar returns. A save error keeps it open with the entries
             ' intact.
             Me.Close()

@@ -19,12 +19,9 @@ Namespace Extensiones
         End Sub
         <Extension>
         Public Sub CargaDesdeEnum(combo As ComboBox, enumArray As System.Array, Optional ordenar As Boolean = False, Optional valueAsString As Boolean = False)
-            'Los valores del enum
-            Dim enumValues As Array = enumArray
-
             Dim datasource As New List(Of KeyValuePair(Of Object, String))
             ' Every element must be an enum value, or the loop throws an invalid cast.
-            For Each value As [Enum] In enumValues
+            For Each value As [Enum] In enumArray
                 'No agrego si no tiene Browsable(True)
                 If CheckBrowsable(value) Then
                     ' With valueAsString, the bound value is the member name instead of the enum

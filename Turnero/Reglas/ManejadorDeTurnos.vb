@@ -46,7 +46,7 @@ Namespace Reglas
         End Sub
 
         Public Sub ReiniciarTurnero()
-            _turnos = New Turnero.Entidades.Turnos
+            _turnos = New Turnos
             _turnosXml.Guardar(_turnos)
 
             OnTurnosChanged(Nothing)

@@ -21,10 +21,10 @@ Namespace Reglas
             _nombreArchivoDefault = nombreArchivoDefault
         End Sub
 
-        Public Function Leer() As Entidades.Turnos
+        Public Function Leer() As Turnos
             Return Leer(_nombreArchivoDefault)
         End Function
-        Private Function Leer(ByVal fileName As String) As Entidades.Turnos
+        Private Function Leer(ByVal fileName As String) As Turnos
             If String.IsNullOrWhiteSpace(fileName) = True Then
                 Return Leer()
             Else
@@ -34,19 +34,15 @@ Namespace Reglas
         ''' <summary>
         ''' A missing file yields an empty Turnos instead of an error.
         ''' </summary>
-        Private Function Leer(ByVal fileName As FileInfo) As Entidades.Turnos
+        Private Function Leer(ByVal fileName As FileInfo) As Turnos
             If fileName.Exists = True Then
-                Try
-                    Dim serializador As XmlSerializer = New XmlSerializer(GetType(Turnos))
+                ' A read or parse failure is passed on, so a corrupt file is not taken for an
+                ' absent one and overwritten with an empty queue.
+                Dim serializador As XmlSerializer = New XmlSerializer(GetType(Turnos))
 
-                    Using sr As StreamReader = New StreamReader(fileName.FullName)
-                        Return CType(serializador.Deserialize(sr), Turnos)
-                    End Using
-                Catch ex As Exception
-                    ' A read or parse failure is passed on, so a corrupt file is not taken for an
-                    ' absent one and overwritten with an empty queue.
-                    Throw
-                End Try
+                Using sr As StreamReader = New StreamReader(fileName.FullName)
+                    Return CType(serializador.Deserialize(sr), Turnos)
+                End Using
             Else
                 Return New Turnos
             End If
